@@ -19,5 +19,12 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.Basilica.Main
         End Sub
+
+        ' Mono draws bordered AutoSize labels without their text unless compatible text rendering is on.
+        Protected Shared Shadows ReadOnly Property UseCompatibleTextRendering() As Boolean
+            Get
+                Return True
+            End Get
+        End Property
     End Class
 End Namespace
