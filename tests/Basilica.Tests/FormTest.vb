@@ -87,7 +87,7 @@ Public MustInherit Class FormTest
 
     Protected Function CreateCodf() As String
         Press(F.ButtonCreateCODF)
-        Return F.RtbCODF.Text
+        Return F.RtbCODF.Text.Replace(vbCr, "")
     End Function
 
 End Class
