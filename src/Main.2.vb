@@ -24,6 +24,8 @@ Partial Public Class Main
         nbrOfManuals = 5
         init_knobs()
         init_PictureBoxes()
+        ' The knob and stop counters start from 0 again too.
+        clear_pBoxes()
 
         init_ManualstopsList()
         init_PedalstopsList()
