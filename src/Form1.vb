@@ -414,6 +414,7 @@ Partial Public Class Main
         If CheckBoxNameInCaps.Checked Then
             knob(knobIndex).name = knob(knobIndex).name.ToUpper
         End If
+        knob(knobIndex).couplerCode = getCouplerCode(knob(knobIndex).name)
         knob(knobIndex).manual = getManualNumber(knobNumber)
         ' A coupler shows no manual number in the label, unlike a stop.
         LabelManual.Text = ""

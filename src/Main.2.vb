@@ -773,6 +773,7 @@ Partial Public Class Main
             If CheckBoxNameInCaps.Checked Then
                 .name = .name.ToUpper
             End If
+            .couplerCode = getCouplerCode(.name)
 
             .manual = getManualNumber(selectedKnobIndex)
             LabelManual.Text = .manual.ToString
