@@ -327,6 +327,8 @@ Module ODFcode
         For i As Object = 1 To 96
             Dim j As Integer = CInt(i)
             If knob(j).isRank Then
+                ' Recomputed every time, so a rank follows a swell box that was unticked since.
+                knob(j).isEnclosed = False
                 ' A manual gets an enclosure only if its checkbox is ticked and at least one rank
                 ' knob sits on it. Ticking the box for a manual without ranks writes nothing for
                 ' that manual.

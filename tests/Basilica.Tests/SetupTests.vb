@@ -61,6 +61,19 @@ Public Class SetupTests
     End Sub
 
     <Test>
+    Public Sub SwellBoxDecidesTheEnclosureAndTheEnclosedRanks()
+        Pick(Knob(17), F.ManualStopsList, "Montre 8")
+        Dim codf = CreateCodf()
+        StringAssert.Contains("<EnclosureCode>210</EnclosureCode>", codf)
+        StringAssert.Contains("<Encl_IsEnclosed>Y</Encl_IsEnclosed>" & vbLf & "<Encl_EnclosureCode>210<", codf)
+
+        F.CheckBoxSwell_I.Checked = False
+        codf = CreateCodf()
+        StringAssert.DoesNotContain("<enclosure>", codf)
+        StringAssert.Contains("<Encl_IsEnclosed>N</Encl_IsEnclosed>", codf)
+    End Sub
+
+    <Test>
     Public Sub SetupValuesAppearInTheCodf()
         Pick(Knob(17), F.ManualStopsList, "Montre 8")
         Pick(Knob(24), F.CouplersList, "* Tremulant *")
