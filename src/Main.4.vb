@@ -518,7 +518,7 @@ Partial Public Class Main
         '        Manual V    = 4
         '        Pedal       = 5
 
-        For j = 0 To 95
+        For j = 0 To 96
             If (knob(j).used = True) Then
                 RTBox.Text = RTBox.Text + j.ToString + "  " + knob(j).name + "   " + CStr(knob(j).manual) + "   x=" + knob(j).loc2.X.ToString + "   y=" + knob(j).loc2.Y.ToString
                 RTBox.Text = RTBox.Text + vbCrLf

@@ -39,9 +39,10 @@ Public Class AuthorToolsTests
         F = Fresh()
         Pick(Knob(12), F.PedalStopsList, "Basse 8")
         Pick(Knob(50), F.ManualStopsList, "Montre 8")
+        Pick(Knob(96), F.CouplersList, "I to Ped 8ft")
         Press(F.ButtonLocationJamb)
         Dim lines = F.RTBox.Text.Replace(vbCr, "").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        CollectionAssert.AreEqual({"12  Basse 8   0   x=441   y=453", "50  Montre 8   3   x=217   y=560"}, lines)
+        CollectionAssert.AreEqual({"12  Basse 8   0   x=441   y=453", "50  Montre 8   3   x=217   y=560", "96  I to Ped 8ft   5   x=889   y=25"}, lines)
 
         Press(F.ButtonTool1)
         Dim generated = F.RTBox.Text
