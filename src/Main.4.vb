@@ -6,10 +6,14 @@ Partial Public Class Main
     ''' Codes follow the table's own pattern: 1, then the target manual as the hundreds digit (0 for
     ''' Ped), then source×5 plus 0 for 16ft, 1 for 8ft or Uni.Off, 2 for 4ft, 3 for Bass and 4 for
     ''' Melody, with Ped as source 0. Example: "III to II 4ft" is 1000 + 2×100 + 3×5 + 2 = 1217.
-    ''' Text must match exactly, case included; anything else returns 0.
+    ''' Text is matched to the Couplers list's entry whatever its case, so a name put in capitals
+    ''' keeps its code; anything else returns 0.
     ''' </summary>
     Function getCouplerCode(ByVal txt As String)
         Dim code As Integer
+        For Each entry As String In CouplersList.Items
+            If String.Compare(entry, txt, True) = 0 Then txt = entry
+        Next
         Select Case txt
             Case "Ped to I 16ft" : code = 1100
             Case "Ped to I 8ft" : code = 1101

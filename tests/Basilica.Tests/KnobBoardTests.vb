@@ -155,6 +155,7 @@ Public Class KnobBoardTests
         Assert.AreEqual("BOURDON 8", ODFcode.knob(18).name)
         Assert.AreEqual("BOURDON_8", ODFcode.knob(18).folder)
         Assert.AreEqual("I TO PED 8FT", ODFcode.knob(19).name)
+        Assert.AreEqual(1006, ODFcode.knob(19).couplerCode)
     End Sub
 
 End Class
