@@ -70,6 +70,12 @@ Partial Public Class Main
         ' Setting Value outside the control's Minimum to Maximum range throws
         ' ArgumentOutOfRangeException, so 3 must stay within the range set on NumericMaxFlow.
         NumericMaxFlow.Value = maxFlow
+        ' The manual count and the volumes go back on SETUP too: the count's ValueChanged lays the
+        ' board out again, and each volume's sets its division's volume to 0, as init_divisions does.
+        NumericNbrOfManuals.Value = nbrOfManuals
+        For Each volumeControl As NumericUpDown In {numericVolumePed, NumericVolumeM1, NumericVolumeM2, NumericVolumeM3, NumericVolumeM4, NumericVolumeM5}
+            volumeControl.Value = 0
+        Next
 
         labelInf.Text = ""
         LabelManual.Text = ""

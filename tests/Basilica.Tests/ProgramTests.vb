@@ -50,6 +50,7 @@ Public Class ProgramTests
         PlaceFile(Path.Combine(Application.StartupPath, "manualsNewStops.txt"), "Viole 4")
         Press(F.ButtonDemo2)
         F.NumericVolumeM1.Value = 5
+        F.NumericNbrOfManuals.Value = 2
         F.NumNbrKeyManuals.Value = 54
         ODFcode.knobFont = New Drawing.Font("arial", 14)
         F.ManualStopsList.Items.Add("Extra")
@@ -69,6 +70,11 @@ Public Class ProgramTests
         Assert.AreEqual(8, ODFcode.knobFont.Size)
         Assert.AreEqual(11, ODFcode.jambFont.Size)
         Assert.IsTrue(F.CheckBoxSwell_I.Checked And F.CheckBoxSwell_V.Checked)
+        ' SETUP shows the manual count and volume that the CODF is written with.
+        Assert.AreEqual(5, F.NumericNbrOfManuals.Value)
+        Assert.AreEqual(0, F.NumericVolumeM1.Value)
+        Assert.IsTrue(F.LabelManual5.Visible)
+        StringAssert.Contains("<!-- 5 manuals -->" & vbLf & "<!-- Volume  0 -->" & vbLf & "<!-- Volume  0 -->", CreateCodf())
     End Sub
 
 End Class
