@@ -345,6 +345,7 @@ Module ODFcode
                 If knob(j).manual = 4 And Main.CheckBoxSwell_IV.Checked = True Then
                     manual(4).isEnclosed = True
                     knob(j).isEnclosed = True
+                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
                     enclosure(knob(j).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
                     enclosure(knob(j).manual).x1 = 940
                     enclosure(knob(j).manual).y1 = 110
@@ -352,6 +353,7 @@ Module ODFcode
                 If knob(j).manual = 3 And Main.CheckBoxSwell_III.Checked = True Then
                     manual(3).isEnclosed = True
                     knob(j).isEnclosed = True
+                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
                     enclosure(knob(j).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
                     enclosure(knob(j).manual).x1 = 940
                     enclosure(knob(j).manual).y1 = 200
@@ -359,6 +361,7 @@ Module ODFcode
                 If knob(j).manual = 2 And Main.CheckBoxSwell_II.Checked = True Then
                     manual(2).isEnclosed = True
                     knob(j).isEnclosed = True
+                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
                     enclosure(knob(j).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
                     enclosure(knob(j).manual).x1 = 940
                     enclosure(knob(j).manual).y1 = 290
@@ -366,6 +369,7 @@ Module ODFcode
                 If knob(j).manual = 1 And Main.CheckBoxSwell_I.Checked = True Then
                     manual(1).isEnclosed = True
                     knob(j).isEnclosed = True
+                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
                     enclosure(knob(j).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
                     enclosure(knob(j).manual).x1 = 940
                     enclosure(knob(j).manual).y1 = 380

@@ -71,6 +71,13 @@ Public Class SetupTests
         codf = CreateCodf()
         StringAssert.DoesNotContain("<enclosure>", codf)
         StringAssert.Contains("<Encl_IsEnclosed>N</Encl_IsEnclosed>", codf)
+
+        ' Knob 60 goes from manual 3 to manual 1 when the count drops to 4; its rank follows.
+        F.CheckBoxSwell_I.Checked = True
+        Pick(Knob(60), F.ManualStopsList, "Bourdon 8")
+        F.NumericNbrOfManuals.Value = 4
+        codf = CreateCodf()
+        Assert.AreEqual(2, Regex.Matches(codf, "<Encl_EnclosureCode>210<").Count)
     End Sub
 
     <Test>
