@@ -1386,8 +1386,8 @@ Module ODFcode
         line += "<Samples_RelSampleFileFolderIfRelSamplesStoredInSeparateFiles></Samples_RelSampleFileFolderIfRelSamplesStoredInSeparateFiles>" & vbCrLf
         line += "<Samples_MIDINoteNumIncrementFromPipesToSamples>0</Samples_MIDINoteNumIncrementFromPipesToSamples>" & vbCrLf
         line += "<Samples_SampleMIDINoteNumOfFirstAvailableSample>36</Samples_SampleMIDINoteNumOfFirstAvailableSample>" & vbCrLf
-        ' The last sample note is 36 plus the pipe count, so 61 pipes give 97.
-        line += "<Samples_SampleMIDINoteNumOfLastAvailableSample>" & (36 + rank(x).numberOfPipes) & "</Samples_SampleMIDINoteNumOfLastAvailableSample>" & vbCrLf
+        ' The last sample note is that of the last pipe, so 61 pipes from note 36 give 96.
+        line += "<Samples_SampleMIDINoteNumOfLastAvailableSample>" & (36 + rank(x).numberOfPipes - 1) & "</Samples_SampleMIDINoteNumOfLastAvailableSample>" & vbCrLf
         line += "<Samples_MIDINoteNumIncBetweenSamples>1</Samples_MIDINoteNumIncBetweenSamples>" & vbCrLf
         line += "<Samples_AssumeTunedToConcertPitchAndEqualTemp>Y</Samples_AssumeTunedToConcertPitchAndEqualTemp>" & vbCrLf
         line += "<Samples_RankBasePitch64ftHarmNumIfAssumedTunedToConcertPitch>8</Samples_RankBasePitch64ftHarmNumIfAssumedTunedToConcertPitch>" & vbCrLf

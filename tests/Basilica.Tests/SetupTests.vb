@@ -27,7 +27,11 @@ Public Class SetupTests
         Pick(Knob(1), F.PedalStopsList, "Soubasse 16")
         Assert.AreEqual(56, ODFcode.knob(17).numberOfPipes)
         Assert.AreEqual(30, ODFcode.knob(1).numberOfPipes)
-        StringAssert.Contains("<NumberOfPipes>56</NumberOfPipes>", CreateCodf())
+        Dim codf = CreateCodf()
+        StringAssert.Contains("<NumberOfPipes>56</NumberOfPipes>", codf)
+        ' The last sample is that of the last pipe, from note 36.
+        StringAssert.Contains("<Samples_SampleMIDINoteNumOfLastAvailableSample>91<", codf)
+        StringAssert.Contains("<Samples_SampleMIDINoteNumOfLastAvailableSample>65<", codf)
     End Sub
 
     <Test>
