@@ -215,7 +215,7 @@ Module ODFcode
     Public nbrOfLabels As Integer = 0
 
     ''' <summary>
-    ''' This is written as is into every tremulant's FrequencyHz, formatted by the current culture.
+    ''' This is written into every tremulant's FrequencyHz, with a decimal point whatever the culture.
     ''' </summary>
     Public tremulantFrequency As Single = 5.2
     ''' <summary>
@@ -1399,9 +1399,9 @@ Module ODFcode
         ' is written as division code 3. The result names a division by its DivisionCode.
         line += "<WindSupply_DivisionCodeOfWindchest>" & rank(x).manual + 1 & "</WindSupply_DivisionCodeOfWindchest>" & vbCrLf
         ' Rnd returns a Single in [0, 1), so this is a fresh value in [0, maxFlow) for every rank.
-        ' It is written with the current culture's decimal separator. A maxFlow of 0 writes 0 for
+        ' It is written with a decimal point whatever the culture. A maxFlow of 0 writes 0 for
         ' every rank.
-        line += "<WindSupply_MaxFlowRandomisationPct>" & Rnd() * maxFlow & "</WindSupply_MaxFlowRandomisationPct>" & vbCrLf
+        line += "<WindSupply_MaxFlowRandomisationPct>" & (Rnd() * maxFlow).ToString(System.Globalization.CultureInfo.InvariantCulture) & "</WindSupply_MaxFlowRandomisationPct>" & vbCrLf
         ' Both the note-36 and the note-96 level receive vol36, so the level adjustment is flat
         ' across the rank.
         line += "<Amp_PipeMIDINoteNum036_LevelAdjustDecibels>" & vol36 & "</Amp_PipeMIDINoteNum036_LevelAdjustDecibels>" & vbCrLf
@@ -1615,8 +1615,8 @@ Module ODFcode
         line += "<SustainingSoundEffect_RankID></SustainingSoundEffect_RankID>" & vbCrLf
         line += "<SustainingSoundEffect_MIDINoteNumber>0</SustainingSoundEffect_MIDINoteNumber>" & vbCrLf
         line += "<TremulantCodeFromWhichToCopyState></TremulantCodeFromWhichToCopyState>" & vbCrLf
-        ' A Single joined with & follows the current culture, so 5.2 can come out as "5,2".
-        line += "<FrequencyHz>" & tremulantFrequency & "</FrequencyHz>" & vbCrLf
+        ' Written with a decimal point whatever the culture, so 5.2 never comes out as "5,2".
+        line += "<FrequencyHz>" & tremulantFrequency.ToString(System.Globalization.CultureInfo.InvariantCulture) & "</FrequencyHz>" & vbCrLf
         line += "<MaxFrequencyRandomisationPct>15</MaxFrequencyRandomisationPct>" & vbCrLf
         line += "<MaxDepthRandomisationPct>15</MaxDepthRandomisationPct>" & vbCrLf
         line += "</tremulant>" & vbCrLf & vbCrLf

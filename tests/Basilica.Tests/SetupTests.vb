@@ -99,11 +99,19 @@ Public Class SetupTests
         Assert.AreEqual(1, WithDialogsClosed(Sub() Press(F.ButtonJambFont)))
         Assert.AreEqual("11", F.LabelJambFontSize.Text)
         F.CheckBoxWinds.Checked = True
-        Dim codf = CreateCodf()
+        ' Decimals are written with a point whatever the culture.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+        Dim codf As String
+        Try
+            codf = CreateCodf()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         StringAssert.Contains("<!-- Volume  3 -->" & vbLf & "<!-- Volume  -4 -->", codf)
         StringAssert.Contains("<Amp_PipeMIDINoteNum036_LevelAdjustDecibels>2<", codf)
         StringAssert.Contains("<WindSupply_MaxFlowRandomisationPct>0<", codf)
-        StringAssert.Contains("<FrequencyHz>" & CSng(6.5) & "</FrequencyHz>", codf)
+        StringAssert.Contains("<FrequencyHz>6.5</FrequencyHz>", codf)
         StringAssert.Contains("<UniqueOrganID>812345</UniqueOrganID>", codf)
         StringAssert.Contains("<Name>Test Organ</Name>", codf)
         StringAssert.Contains("<ShortName>Test</ShortName>", codf)
