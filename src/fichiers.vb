@@ -100,8 +100,9 @@ Module fichiers
         Main.NumericVolumeM5.Value = division(5).volume
 
 
-        ' The loop ends only on an exact "</Hauptwerk>" line.
-        While linedata <> "</Hauptwerk>"
+        ' The loop ends on an exact "</Hauptwerk>" line, or at the end of the file, where ReadLine
+        ' returns Nothing.
+        While linedata IsNot Nothing AndAlso linedata <> "</Hauptwerk>"
             linedata = CODF_file.ReadLine()
             If Left(linedata, 8) = "<!--R#ID" Or Left(linedata, 8) = "<!--P#ID" Or Left(linedata, 8) = "<!--C#ID" Then
                 ' The character right after "<!--" gives the type: R, P or C.

@@ -115,6 +115,12 @@ Public Class CodfTests
         Assert.AreEqual("Pedals", ODFcode.knob(1).subFolder)
         Assert.AreEqual("4", F.LabelKnobsUsed.Text)
         Assert.AreEqual("3", F.LabelStopsUsed.Text)
+
+        ' A file cut short before its closing tag still reloads.
+        File.WriteAllLines(Saved(), File.ReadAllLines(Saved()).Where(Function(l) l <> "</Hauptwerk>"))
+        Press(F.ButtonClearPBox)
+        Assert.AreEqual(1, WithDialogsClosed(Sub() Press(F.ButtonReloadCodf)))
+        Assert.AreEqual({1, 17, 18, 48}, Enumerable.Range(0, 97).Where(Function(k) ODFcode.knob(k).used).ToArray())
     End Sub
 
     <Test>
