@@ -471,11 +471,12 @@ Partial Public Class Main
             PictureBox47.Click, _
             PictureBox48.Click
 
+        ' The knob selected before goes back to "off" unless it holds a stop, coupler or tremulant.
+        If selectedKnob IsNot Nothing AndAlso Not knob(selectedKnobIndex).used Then set_image_Off(selectedKnob)
         selectedKnob = sender
         ' Val returns 0 for an empty or non-numeric Tag, which selects knob 0.
         selectedKnobIndex = CInt(Val(sender.tag))
         labelInf.Text = Val(sender.Tag)
-        ' Only the clicked box is switched to the "on" image here.
         set_image_On(sender)
     End Sub
 
