@@ -472,28 +472,28 @@ Partial Public Class Main
     ''' With no style checked, the previous image names and ID stay unchanged.
     ''' </summary>
     Sub set_jamb_buttons()
-        If RadioButton1.Checked = True Then
+        If RadioJambKnob72.Checked = True Then
             jambButtonOn = "knob72on.bmp"
             jambButtonOff = "knob72off.bmp"
             jambButtonMask = "knob72mask.bmp"
             jambButtonID = 6
         End If
 
-        If RadioButton2.Checked = True Then
+        If RadioJambKnob84.Checked = True Then
             jambButtonOn = "knob84on.bmp"
             jambButtonOff = "knob84off.bmp"
             jambButtonMask = "knob84mask.bmp"
             jambButtonID = 7
         End If
 
-        If RadioButton3.Checked = True Then
+        If RadioJambRoundKnob84.Checked = True Then
             jambButtonOn = "roundknob84on.bmp"
             jambButtonOff = "roundknob84off.bmp"
             jambButtonMask = "roundknob84mask.bmp"
             jambButtonID = 8
         End If
 
-        If RadioButton4.Checked = True Then
+        If RadioJambTab.Checked = True Then
             jambButtonOn = "tab-white-on.bmp"
             jambButtonOff = "tab-white-off.bmp"
             jambButtonMask = "tab-white-mask.bmp"

@@ -137,8 +137,7 @@ Partial Public Class Main
     End Sub
 
     '*********** SELF DEMO ************************************
-    Private Sub ButtonDemo3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDemo4.Click
-        ' Wired to ButtonDemo4's Click despite its name, and loads the three-manual layout.
+    Private Sub ButtonDemo3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDemo3.Click
         NumericNbrOfManuals.Value = 3
         clear_pBoxes()
         assignStop(PictureBox1, "Principal 32")
@@ -210,10 +209,10 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Wired to Button1's Click. The four-manual layout loads only when registered is nonzero;
+    ''' The four-manual layout loads only when registered is nonzero;
     ''' otherwise it shows a message and changes nothing.
     ''' </summary>
-    Private Sub ButtonDemo4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub ButtonDemo4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDemo4.Click
         If registered = 0 Then
             MsgBox("Registered version only")
             Exit Sub
@@ -424,7 +423,7 @@ Partial Public Class Main
         pbox.Refresh()
     End Sub
 
-    Private Sub Button1_how_register(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHowRegister.Click
+    Private Sub ButtonHowRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHowRegister.Click
         ' The message is bilingual, English first and then French, each part on its own line.
         MsgBox("To register Basilica, please send 30 € to my Paypal account : ORGANSALES@MAIL.EXAMPLE " & vbCrLf & _
                "You will receive within 2 or 3 days your login and password" & vbCrLf & _

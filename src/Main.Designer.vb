@@ -9,8 +9,8 @@ Partial Class Main
     Private Sub InitializeComponent()
         Me.TabControl = New System.Windows.Forms.TabControl
         Me.TabPage1 = New System.Windows.Forms.TabPage
-        Me.Button1 = New System.Windows.Forms.Button
         Me.ButtonDemo4 = New System.Windows.Forms.Button
+        Me.ButtonDemo3 = New System.Windows.Forms.Button
         Me.ButtonDemo2 = New System.Windows.Forms.Button
         Me.ButtonDemo1 = New System.Windows.Forms.Button
         Me.ButtonClearLastKnob = New System.Windows.Forms.Button
@@ -131,7 +131,7 @@ Partial Class Main
         Me.TabPage2 = New System.Windows.Forms.TabPage
         Me.ButtonLocationJamb = New System.Windows.Forms.Button
         Me.ButtonConvertXmlToVB = New System.Windows.Forms.Button
-        Me.ButtonTool1 = New System.Windows.Forms.Button
+        Me.ButtonCreateHandles = New System.Windows.Forms.Button
         Me.ButtonInfos = New System.Windows.Forms.Button
         Me.RTBox = New System.Windows.Forms.RichTextBox
         Me.TabPage3 = New System.Windows.Forms.TabPage
@@ -183,10 +183,10 @@ Partial Class Main
         Me.Label14 = New System.Windows.Forms.Label
         Me.Label12 = New System.Windows.Forms.Label
         Me.ButtonJambFont = New System.Windows.Forms.Button
-        Me.RadioButton4 = New System.Windows.Forms.RadioButton
-        Me.RadioButton3 = New System.Windows.Forms.RadioButton
-        Me.RadioButton2 = New System.Windows.Forms.RadioButton
-        Me.RadioButton1 = New System.Windows.Forms.RadioButton
+        Me.RadioJambTab = New System.Windows.Forms.RadioButton
+        Me.RadioJambRoundKnob84 = New System.Windows.Forms.RadioButton
+        Me.RadioJambKnob84 = New System.Windows.Forms.RadioButton
+        Me.RadioJambKnob72 = New System.Windows.Forms.RadioButton
         Me.PictureBox102 = New System.Windows.Forms.PictureBox
         Me.PictureBox101 = New System.Windows.Forms.PictureBox
         Me.PictureBox100 = New System.Windows.Forms.PictureBox
@@ -197,7 +197,7 @@ Partial Class Main
         Me.PictureBox103 = New System.Windows.Forms.PictureBox
         Me.PictureBox98 = New System.Windows.Forms.PictureBox
         Me.PictureBox97 = New System.Windows.Forms.PictureBox
-        Me.RadioYelllow = New System.Windows.Forms.RadioButton
+        Me.RadioYellow = New System.Windows.Forms.RadioButton
         Me.RadioWood = New System.Windows.Forms.RadioButton
         Me.Label1 = New System.Windows.Forms.Label
         Me.Panel2 = New System.Windows.Forms.Panel
@@ -400,8 +400,8 @@ Partial Class Main
         '
         Me.TabPage1.BackColor = System.Drawing.Color.FromArgb(CType(CType(150, Byte), Integer), CType(CType(200, Byte), Integer), CType(CType(150, Byte), Integer))
         Me.TabPage1.BackgroundImage = My.Resources.Resources.Background_001
-        Me.TabPage1.Controls.Add(Me.Button1)
         Me.TabPage1.Controls.Add(Me.ButtonDemo4)
+        Me.TabPage1.Controls.Add(Me.ButtonDemo3)
         Me.TabPage1.Controls.Add(Me.ButtonDemo2)
         Me.TabPage1.Controls.Add(Me.ButtonDemo1)
         Me.TabPage1.Controls.Add(Me.ButtonClearLastKnob)
@@ -526,23 +526,23 @@ Partial Class Main
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Text = "TabPage1"
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(885, 366)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(58, 32)
-        Me.Button1.TabIndex = 125
-        Me.Button1.Text = "Demo 4"
-        Me.Button1.UseVisualStyleBackColor = True
-        '
         'ButtonDemo4
         '
-        Me.ButtonDemo4.Location = New System.Drawing.Point(885, 327)
+        Me.ButtonDemo4.Location = New System.Drawing.Point(885, 366)
         Me.ButtonDemo4.Name = "ButtonDemo4"
         Me.ButtonDemo4.Size = New System.Drawing.Size(58, 32)
-        Me.ButtonDemo4.TabIndex = 124
-        Me.ButtonDemo4.Text = "Demo 3"
+        Me.ButtonDemo4.TabIndex = 125
+        Me.ButtonDemo4.Text = "Demo 4"
         Me.ButtonDemo4.UseVisualStyleBackColor = True
+        '
+        'ButtonDemo3
+        '
+        Me.ButtonDemo3.Location = New System.Drawing.Point(885, 327)
+        Me.ButtonDemo3.Name = "ButtonDemo3"
+        Me.ButtonDemo3.Size = New System.Drawing.Size(58, 32)
+        Me.ButtonDemo3.TabIndex = 124
+        Me.ButtonDemo3.Text = "Demo 3"
+        Me.ButtonDemo3.UseVisualStyleBackColor = True
         '
         'ButtonDemo2
         '
@@ -1550,7 +1550,7 @@ Partial Class Main
         Me.TabPage2.BackColor = System.Drawing.Color.FromArgb(CType(CType(150, Byte), Integer), CType(CType(200, Byte), Integer), CType(CType(150, Byte), Integer))
         Me.TabPage2.Controls.Add(Me.ButtonLocationJamb)
         Me.TabPage2.Controls.Add(Me.ButtonConvertXmlToVB)
-        Me.TabPage2.Controls.Add(Me.ButtonTool1)
+        Me.TabPage2.Controls.Add(Me.ButtonCreateHandles)
         Me.TabPage2.Controls.Add(Me.ButtonInfos)
         Me.TabPage2.Controls.Add(Me.RTBox)
         Me.TabPage2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1580,14 +1580,14 @@ Partial Class Main
         Me.ButtonConvertXmlToVB.Text = "Convert XML to VB"
         Me.ButtonConvertXmlToVB.UseVisualStyleBackColor = True
         '
-        'ButtonTool1
+        'ButtonCreateHandles
         '
-        Me.ButtonTool1.Location = New System.Drawing.Point(301, 77)
-        Me.ButtonTool1.Name = "ButtonTool1"
-        Me.ButtonTool1.Size = New System.Drawing.Size(112, 22)
-        Me.ButtonTool1.TabIndex = 2
-        Me.ButtonTool1.Text = "Create Handles"
-        Me.ButtonTool1.UseVisualStyleBackColor = True
+        Me.ButtonCreateHandles.Location = New System.Drawing.Point(301, 77)
+        Me.ButtonCreateHandles.Name = "ButtonCreateHandles"
+        Me.ButtonCreateHandles.Size = New System.Drawing.Size(112, 22)
+        Me.ButtonCreateHandles.TabIndex = 2
+        Me.ButtonCreateHandles.Text = "Create Handles"
+        Me.ButtonCreateHandles.UseVisualStyleBackColor = True
         '
         'ButtonInfos
         '
@@ -2081,10 +2081,10 @@ Partial Class Main
         Me.Panel4.Controls.Add(Me.Label14)
         Me.Panel4.Controls.Add(Me.Label12)
         Me.Panel4.Controls.Add(Me.ButtonJambFont)
-        Me.Panel4.Controls.Add(Me.RadioButton4)
-        Me.Panel4.Controls.Add(Me.RadioButton3)
-        Me.Panel4.Controls.Add(Me.RadioButton2)
-        Me.Panel4.Controls.Add(Me.RadioButton1)
+        Me.Panel4.Controls.Add(Me.RadioJambTab)
+        Me.Panel4.Controls.Add(Me.RadioJambRoundKnob84)
+        Me.Panel4.Controls.Add(Me.RadioJambKnob84)
+        Me.Panel4.Controls.Add(Me.RadioJambKnob72)
         Me.Panel4.Controls.Add(Me.PictureBox102)
         Me.Panel4.Controls.Add(Me.PictureBox101)
         Me.Panel4.Controls.Add(Me.PictureBox100)
@@ -2142,49 +2142,49 @@ Partial Class Main
         Me.ButtonJambFont.Text = "Select Font"
         Me.ButtonJambFont.UseVisualStyleBackColor = True
         '
-        'RadioButton4
+        'RadioJambTab
         '
-        Me.RadioButton4.AutoSize = True
-        Me.RadioButton4.Checked = True
-        Me.RadioButton4.Location = New System.Drawing.Point(282, 143)
-        Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(66, 17)
-        Me.RadioButton4.TabIndex = 11
-        Me.RadioButton4.TabStop = True
-        Me.RadioButton4.Text = "80 x 100"
-        Me.RadioButton4.UseVisualStyleBackColor = True
+        Me.RadioJambTab.AutoSize = True
+        Me.RadioJambTab.Checked = True
+        Me.RadioJambTab.Location = New System.Drawing.Point(282, 143)
+        Me.RadioJambTab.Name = "RadioJambTab"
+        Me.RadioJambTab.Size = New System.Drawing.Size(66, 17)
+        Me.RadioJambTab.TabIndex = 11
+        Me.RadioJambTab.TabStop = True
+        Me.RadioJambTab.Text = "80 x 100"
+        Me.RadioJambTab.UseVisualStyleBackColor = True
         '
-        'RadioButton3
+        'RadioJambRoundKnob84
         '
-        Me.RadioButton3.AutoSize = True
-        Me.RadioButton3.Location = New System.Drawing.Point(193, 143)
-        Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Size = New System.Drawing.Size(60, 17)
-        Me.RadioButton3.TabIndex = 10
-        Me.RadioButton3.TabStop = True
-        Me.RadioButton3.Text = "84 x 84"
-        Me.RadioButton3.UseVisualStyleBackColor = True
+        Me.RadioJambRoundKnob84.AutoSize = True
+        Me.RadioJambRoundKnob84.Location = New System.Drawing.Point(193, 143)
+        Me.RadioJambRoundKnob84.Name = "RadioJambRoundKnob84"
+        Me.RadioJambRoundKnob84.Size = New System.Drawing.Size(60, 17)
+        Me.RadioJambRoundKnob84.TabIndex = 10
+        Me.RadioJambRoundKnob84.TabStop = True
+        Me.RadioJambRoundKnob84.Text = "84 x 84"
+        Me.RadioJambRoundKnob84.UseVisualStyleBackColor = True
         '
-        'RadioButton2
+        'RadioJambKnob84
         '
-        Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(104, 143)
-        Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(60, 17)
-        Me.RadioButton2.TabIndex = 9
-        Me.RadioButton2.TabStop = True
-        Me.RadioButton2.Text = "84 x 84"
-        Me.RadioButton2.UseVisualStyleBackColor = True
+        Me.RadioJambKnob84.AutoSize = True
+        Me.RadioJambKnob84.Location = New System.Drawing.Point(104, 143)
+        Me.RadioJambKnob84.Name = "RadioJambKnob84"
+        Me.RadioJambKnob84.Size = New System.Drawing.Size(60, 17)
+        Me.RadioJambKnob84.TabIndex = 9
+        Me.RadioJambKnob84.TabStop = True
+        Me.RadioJambKnob84.Text = "84 x 84"
+        Me.RadioJambKnob84.UseVisualStyleBackColor = True
         '
-        'RadioButton1
+        'RadioJambKnob72
         '
-        Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(17, 143)
-        Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(60, 17)
-        Me.RadioButton1.TabIndex = 8
-        Me.RadioButton1.Text = "72 x 72"
-        Me.RadioButton1.UseVisualStyleBackColor = True
+        Me.RadioJambKnob72.AutoSize = True
+        Me.RadioJambKnob72.Location = New System.Drawing.Point(17, 143)
+        Me.RadioJambKnob72.Name = "RadioJambKnob72"
+        Me.RadioJambKnob72.Size = New System.Drawing.Size(60, 17)
+        Me.RadioJambKnob72.TabIndex = 8
+        Me.RadioJambKnob72.Text = "72 x 72"
+        Me.RadioJambKnob72.UseVisualStyleBackColor = True
         '
         'PictureBox102
         '
@@ -2240,7 +2240,7 @@ Partial Class Main
         Me.Panel3.Controls.Add(Me.PictureBox103)
         Me.Panel3.Controls.Add(Me.PictureBox98)
         Me.Panel3.Controls.Add(Me.PictureBox97)
-        Me.Panel3.Controls.Add(Me.RadioYelllow)
+        Me.Panel3.Controls.Add(Me.RadioYellow)
         Me.Panel3.Controls.Add(Me.RadioWood)
         Me.Panel3.Controls.Add(Me.Label1)
         Me.Panel3.Location = New System.Drawing.Point(231, 28)
@@ -2287,15 +2287,15 @@ Partial Class Main
         Me.PictureBox97.TabIndex = 6
         Me.PictureBox97.TabStop = False
         '
-        'RadioYelllow
+        'RadioYellow
         '
-        Me.RadioYelllow.AutoSize = True
-        Me.RadioYelllow.Location = New System.Drawing.Point(17, 117)
-        Me.RadioYelllow.Name = "RadioYelllow"
-        Me.RadioYelllow.Size = New System.Drawing.Size(56, 17)
-        Me.RadioYelllow.TabIndex = 5
-        Me.RadioYelllow.Text = "Yellow"
-        Me.RadioYelllow.UseVisualStyleBackColor = True
+        Me.RadioYellow.AutoSize = True
+        Me.RadioYellow.Location = New System.Drawing.Point(17, 117)
+        Me.RadioYellow.Name = "RadioYellow"
+        Me.RadioYellow.Size = New System.Drawing.Size(56, 17)
+        Me.RadioYellow.TabIndex = 5
+        Me.RadioYellow.Text = "Yellow"
+        Me.RadioYellow.UseVisualStyleBackColor = True
         '
         'RadioWood
         '

@@ -115,6 +115,6 @@ Partial Class Main
     Friend WithEvents PictureBox96 As System.Windows.Forms.PictureBox
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents ButtonTool1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonCreateHandles As System.Windows.Forms.Button
     Friend WithEvents Label3 As System.Windows.Forms.Label
 End Class

@@ -837,7 +837,7 @@ Partial Public Class Main
     ''' CheckedChanged fires for the button being unchecked as well as the one being checked, so
     ''' switching style runs changeKnobStyle twice.
     ''' </summary>
-    Private Sub KnobStyle_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioYelllow.CheckedChanged, RadioWood.CheckedChanged, RadioBlue.CheckedChanged
+    Private Sub KnobStyle_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioYellow.CheckedChanged, RadioWood.CheckedChanged, RadioBlue.CheckedChanged
         changeKnobStyle()
     End Sub
 

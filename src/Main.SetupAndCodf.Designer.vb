@@ -20,7 +20,7 @@ Partial Class Main
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents PictureBox97 As System.Windows.Forms.PictureBox
-    Friend WithEvents RadioYelllow As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioYellow As System.Windows.Forms.RadioButton
     Friend WithEvents RadioWood As System.Windows.Forms.RadioButton
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents PictureBox98 As System.Windows.Forms.PictureBox
@@ -46,10 +46,10 @@ Partial Class Main
     Friend WithEvents PictureBox100 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox99 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox102 As System.Windows.Forms.PictureBox
-    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioJambTab As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioJambRoundKnob84 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioJambKnob84 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioJambKnob72 As System.Windows.Forms.RadioButton
     Friend WithEvents ButtonJambFont As System.Windows.Forms.Button
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label

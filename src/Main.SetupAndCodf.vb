@@ -8,7 +8,7 @@ Partial Public Class Main
     Sub changeKnobStyle()
         ' If no radio button is checked, buttonOn, buttonOff and the two images keep whatever they
         ' held before.
-        If RadioYelllow.Checked Then
+        If RadioYellow.Checked Then
             buttonOn = "yellow90x30_on.bmp"
             buttonOff = "yellow90x30_off.bmp"
             PboxImageOn = My.Resources.yellow90x30_on
@@ -180,7 +180,7 @@ Partial Public Class Main
         organName = TextBoxOrganName.Text
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxShortName.TextChanged
+    Private Sub TextBoxShortName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxShortName.TextChanged
         ShortName = TextBoxShortName.Text
     End Sub
 
@@ -578,7 +578,7 @@ Partial Public Class Main
         clear_pBoxes()
     End Sub
 
-    Private Sub Create_handle(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonTool1.Click
+    Private Sub Create_handle(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonCreateHandles.Click
         Dim i
 
         RTBox.Text = ""

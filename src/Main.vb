@@ -30,7 +30,7 @@ Partial Public Class Main
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents ButtonDemo1 As System.Windows.Forms.Button
     Friend WithEvents ButtonDemo2 As System.Windows.Forms.Button
-    Friend WithEvents ButtonDemo4 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDemo3 As System.Windows.Forms.Button
     Friend WithEvents ButtonHowRegister As System.Windows.Forms.Button
     Friend WithEvents PictureBox103 As System.Windows.Forms.PictureBox
     Friend WithEvents RadioBlue As System.Windows.Forms.RadioButton
@@ -40,7 +40,7 @@ Partial Public Class Main
     Friend WithEvents CheckBoxKeyboards As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxControls As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxEnclosures As System.Windows.Forms.CheckBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDemo4 As System.Windows.Forms.Button
     Friend WithEvents ButtonHelpFrench As System.Windows.Forms.Button
     Friend WithEvents ButtonReloadCodf As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog

@@ -914,10 +914,10 @@ Module ODFcode
         line += "</customdisplaycontrolstyle>" & vbCrLf
         line += "" & vbCrLf
 
-        ' Exactly one of RadioButton1 to RadioButton4 should be checked. If none is, no style with
+        ' Exactly one of the four jamb style buttons should be checked. If none is, no style with
         ' jambButtonID is written, though every stop, coupler and tremulant names it for its
         ' second display. If several were checked, the ID would be written twice.
-        If Main.RadioButton1.Checked Then
+        If Main.RadioJambKnob72.Checked Then
 
             line += "<customdisplaycontrolstyle>" & vbCrLf
             line += "<ControlStyleID>" & jambButtonID & "</ControlStyleID>" & vbCrLf
@@ -960,8 +960,8 @@ Module ODFcode
             line += "<Text_BoundingBoxPosPixelsRelToTopLeftOfImage_Bottom>55</Text_BoundingBoxPosPixelsRelToTopLeftOfImage_Bottom>" & vbCrLf
             line += "</customdisplaycontrolstyle>" & vbCrLf & vbCrLf
         End If
-        ' The 84x84 jamb style is used for both RadioButton2 and RadioButton3.
-        If Main.RadioButton2.Checked Or Main.RadioButton3.Checked Then
+        ' The 84x84 jamb style is used for both RadioJambKnob84 and RadioJambRoundKnob84.
+        If Main.RadioJambKnob84.Checked Or Main.RadioJambRoundKnob84.Checked Then
 
             line += "<customdisplaycontrolstyle>" & vbCrLf
             line += "<ControlStyleID>" & jambButtonID & "</ControlStyleID>" & vbCrLf
@@ -1005,8 +1005,8 @@ Module ODFcode
             line += "</customdisplaycontrolstyle>" & vbCrLf & vbCrLf
         End If
 
-        ' The 80x100 tab style is used for RadioButton4.
-        If Main.RadioButton4.Checked Then
+        ' The 80x100 tab style is used for RadioJambTab.
+        If Main.RadioJambTab.Checked Then
 
             line += "<customdisplaycontrolstyle>" & vbCrLf
             line += "<ControlStyleID>" & jambButtonID & "</ControlStyleID>" & vbCrLf

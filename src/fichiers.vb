@@ -37,7 +37,7 @@ Module fichiers
     End Sub
 
     Public Sub reload_CODF()
-        Dim input_filename, linedata, Hauptlinedata2, CurrentKnobID, typeOfObject As String
+        Dim input_filename, linedata, knobName, CurrentKnobID, typeOfObject As String
         Dim CODF_file As System.IO.StreamReader
         Dim f As Single
         Dim assignedControl As PictureBox
@@ -119,8 +119,8 @@ Module fichiers
 
                     ' This strips "<!--" and "-->". For example, "<!--abc-->" (length 10) gives
                     ' Substring(4, 3) = "abc".
-                    Hauptlinedata2 = linedata.Substring(4, Len(linedata) - 7)
-                    Main.RtbCODF.Text &= Hauptlinedata2 & vbCrLf
+                    knobName = linedata.Substring(4, Len(linedata) - 7)
+                    Main.RtbCODF.Text &= knobName & vbCrLf
 
                     If typeOfObject = "R" Then
                         assignedControl = getPictureBox(CurrentKnobID)
@@ -129,7 +129,7 @@ Module fichiers
                             ' been read.
                             Continue While
                         End If
-                        Main.assignReloadStop(assignedControl, Hauptlinedata2, typeOfObject)
+                        Main.assignReloadStop(assignedControl, knobName, typeOfObject)
                     End If
 
                     If typeOfObject = "P" Then
@@ -137,7 +137,7 @@ Module fichiers
                         If assignedControl Is Nothing Then
                             Continue While
                         End If
-                        Main.assignReloadStop(assignedControl, Hauptlinedata2, typeOfObject)
+                        Main.assignReloadStop(assignedControl, knobName, typeOfObject)
                     End If
 
                     If typeOfObject = "C" Then
@@ -145,7 +145,7 @@ Module fichiers
                         If assignedControl Is Nothing Then
                             Continue While
                         End If
-                        Main.assignCoupler(assignedControl, Hauptlinedata2)
+                        Main.assignCoupler(assignedControl, knobName)
                     End If
                 End If
 

@@ -28,7 +28,7 @@ Public Class AuthorToolsTests
         StringAssert.Contains("20 = TREMULANT    Tremulant code : 1710", infos)
 
         ' The demos' couplers get their codes too.
-        Press(F.ButtonDemo4)
+        Press(F.ButtonDemo3)
         Press(F.ButtonInfos)
         StringAssert.Contains("74 = COUPLER III TO II 16FT   Coupler code : 1215", F.RTBox.Text)
     End Sub
@@ -44,7 +44,7 @@ Public Class AuthorToolsTests
         Dim lines = F.RTBox.Text.Replace(vbCr, "").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         CollectionAssert.AreEqual({"12  Basse 8   0   x=441   y=453", "50  Montre 8   3   x=217   y=560", "96  I to Ped 8ft   5   x=889   y=25"}, lines)
 
-        Press(F.ButtonTool1)
+        Press(F.ButtonCreateHandles)
         Dim generated = F.RTBox.Text
         Assert.AreEqual(96, generated.Split(","c).Length - 1)
         StringAssert.StartsWith("picturebox1.paint, _", generated)

@@ -131,7 +131,7 @@ Public Class CodfTests
         Assert.AreEqual("You can reload only CODF made with Basilica", Closed.Last())
         Assert.IsFalse(ODFcode.knob.Any(Function(k) k.used))
 
-        Press(F.ButtonDemo4)
+        Press(F.ButtonDemo3)
         CreateCodf()
         Press(F.ButtonSaveCodf)
         Press(F.ButtonClearPBox)

@@ -123,19 +123,19 @@ Public Class KnobBoardTests
         Assert.AreEqual(2, ODFcode.knob(50).manual)
         Assert.IsTrue(ODFcode.knob(69).isCoupler)
 
-        Press(F.ButtonDemo4)
+        Press(F.ButtonDemo3)
         Assert.AreEqual(3D, F.NumericNbrOfManuals.Value)
         Assert.AreEqual("Undamaris 8", ODFcode.knob(69).name)
         Assert.IsTrue(ODFcode.knob(69).isRank And ODFcode.knob(74).isCoupler)
         Assert.AreEqual(3, ODFcode.knob(69).manual)
 
         ' Demo 4 is for registered versions only.
-        Assert.AreEqual(1, WithDialogsClosed(Sub() Press(F.Button1)))
+        Assert.AreEqual(1, WithDialogsClosed(Sub() Press(F.ButtonDemo4)))
         Assert.AreEqual("Registered version only", Closed.Last())
         Assert.AreEqual(3D, F.NumericNbrOfManuals.Value)
         Assert.AreEqual("Undamaris 8", ODFcode.knob(69).name)
         register.registered = True
-        Press(F.Button1)
+        Press(F.ButtonDemo4)
         Assert.AreEqual(4D, F.NumericNbrOfManuals.Value)
         Assert.AreEqual("Piccolo 1", ODFcode.knob(64).name)
         Assert.AreEqual(3, ODFcode.knob(64).manual)

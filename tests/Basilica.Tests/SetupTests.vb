@@ -38,7 +38,7 @@ Public Class SetupTests
     Public Sub KnobStyleSwapsTheImagesOfUsedAndUnusedKnobs()
         Pick(Knob(17), F.ManualStopsList, "Montre 8")
         Dim blueOn = Knob(17).BackgroundImage
-        F.RadioYelllow.Checked = True
+        F.RadioYellow.Checked = True
         Assert.AreNotSame(blueOn, ODFcode.PboxImageOn)
         Assert.AreSame(ODFcode.PboxImageOn, Knob(17).BackgroundImage)
         Assert.AreSame(ODFcode.PboxImageOff, Knob(18).BackgroundImage)
@@ -95,7 +95,7 @@ Public Class SetupTests
         F.NumericUniqueOrganID.Value = 812345
         F.TextBoxOrganName.Text = "Test Organ"
         F.TextBoxShortName.Text = "Test"
-        F.RadioButton2.Checked = True
+        F.RadioJambKnob84.Checked = True
         Assert.AreEqual(1, WithDialogsClosed(Sub() Press(F.ButtonJambFont)))
         Assert.AreEqual("11", F.LabelJambFontSize.Text)
         F.CheckBoxWinds.Checked = True
