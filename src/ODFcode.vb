@@ -246,31 +246,28 @@ Module ODFcode
     ''' per coupler knob, in ascending knob order.
     ''' </summary>
     Public Sub prepare_couplers()
-        Dim n As Integer = 0
-        For i As Object = 0 To 96 ' start at zero : keep all knob ID
-            Dim j As Integer = CInt(i)
-            If knob(j).isCoupler Then
-                n = n + 1
+        For i As Integer = 0 To 96 ' start at zero : keep all knob ID
+            If knob(i).isCoupler Then
                 ' ------------------------------------------------------------------'
-                coupler(i).name = knob(j).name
+                coupler(i).name = knob(i).name
                 ' CInt throws InvalidCastException if the looked-up code cannot be converted to an
                 ' Integer.
-                coupler(i).couplerCode = CInt(Main.getCouplerCode(knob(j).name))
+                coupler(i).couplerCode = CInt(Main.getCouplerCode(knob(i).name))
                 coupler(i).styleID1 = buttonID
-                coupler(i).x1 = knob(j).loc1.X
-                coupler(i).y1 = knob(j).loc1.Y
+                coupler(i).x1 = knob(i).loc1.X
+                coupler(i).y1 = knob(i).loc1.Y
                 coupler(i).styleID2 = jambButtonID
                 ' jamb is written as the second display's page ID. CInt rounds the Single to the
                 ' nearest integer with ties to even, so 2.5 becomes 2.
-                coupler(i).jamb = CInt(knob(j).jamb)
-                coupler(i).x2 = knob(j).loc2.X
-                coupler(i).y2 = knob(j).loc2.Y
+                coupler(i).jamb = CInt(knob(i).jamb)
+                coupler(i).x2 = knob(i).loc2.X
+                coupler(i).y2 = knob(i).loc2.Y
                 ' ------------------------------------------------------------------'
                 coupler(i).knobNumber = "#ID " & i.ToString
-                coupler(i).KnobName = knob(j).name
+                coupler(i).KnobName = knob(i).name
                 ' make_coupler reads coupler(i), so every field above must be filled before this
                 ' call.
-                make_coupler(CInt(i))
+                make_coupler(i)
                 Main.LabelCodfInfo.Text = "Writing Coupler " & i.ToString
                 ' Refresh repaints at once. The loop runs on the UI thread without yielding, so
                 ' without it the label would only show its last text after the loop ends.
@@ -283,27 +280,24 @@ Module ODFcode
     ''' knob order.
     ''' </summary>
     Public Sub prepare_tremulants()
-        Dim n As Integer = 0
-        For i As Object = 0 To 96 ' start at zero : keep all knob ID
-            Dim j As Integer = CInt(i)
-            If knob(j).isTremulant Then
-                n = n + 1
+        For i As Integer = 0 To 96 ' start at zero : keep all knob ID
+            If knob(i).isTremulant Then
                 ' ------------------------------------------------------------------'
-                tremulant(i).name = knob(j).name
+                tremulant(i).name = knob(i).name
                 tremulant(i).manual = knob(i).manual
                 ' The code is looked up from the manual alone, not from the knob. Every tremulant
                 ' knob on one manual therefore gets that manual's code, and make_tremulant names
                 ' each one "Tremulant: " plus the manual number.
-                tremulant(i).tremulantCode = CInt(Main.GetTremulantCode(knob(j).manual))
+                tremulant(i).tremulantCode = CInt(Main.GetTremulantCode(knob(i).manual))
                 tremulant(i).styleID1 = buttonID
-                tremulant(i).x1 = knob(j).loc1.X
-                tremulant(i).y1 = knob(j).loc1.Y
+                tremulant(i).x1 = knob(i).loc1.X
+                tremulant(i).y1 = knob(i).loc1.Y
                 tremulant(i).styleID2 = jambButtonID
-                tremulant(i).jamb = CInt(knob(j).jamb)
-                tremulant(i).x2 = knob(j).loc2.X
-                tremulant(i).y2 = knob(j).loc2.Y
+                tremulant(i).jamb = CInt(knob(i).jamb)
+                tremulant(i).x2 = knob(i).loc2.X
+                tremulant(i).y2 = knob(i).loc2.Y
                 ' ------------------------------------------------------------------'
-                make_tremulant(CInt(i))
+                make_tremulant(i)
                 Main.LabelCodfInfo.Text = "Writing tremulant " & i.ToString
                 Main.LabelCodfInfo.Refresh()
             End If
@@ -324,60 +318,59 @@ Module ODFcode
         manual(2).isEnclosed = False
         manual(1).isEnclosed = False
         ' The scan starts at knob 1, so knob 0 is never marked enclosed.
-        For i As Object = 1 To 96
-            Dim j As Integer = CInt(i)
-            If knob(j).isRank Then
+        For i As Integer = 1 To 96
+            If knob(i).isRank Then
                 ' Recomputed every time, so a rank follows a swell box that was unticked since.
-                knob(j).isEnclosed = False
+                knob(i).isEnclosed = False
                 ' A manual gets an enclosure only if its checkbox is ticked and at least one rank
                 ' knob sits on it. Ticking the box for a manual without ranks writes nothing for
                 ' that manual.
-                If knob(j).manual = 5 And Main.CheckBoxSwell_V.Checked = True Then
-                    knob(j).isEnclosed = True
+                If knob(i).manual = 5 And Main.CheckBoxSwell_V.Checked = True Then
+                    knob(i).isEnclosed = True
                     manual(5).isEnclosed = True
-                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).enclosureCode = knob(j).enclosureCode
+                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).enclosureCode = knob(i).enclosureCode
                     ' All swell controls sit at x 940, stacked 90 px apart with manual 5 at the
                     ' top: 5 at 20, 4 at 110, 3 at 200, 2 at 290 and 1 at 380.
-                    enclosure(knob(j).manual).x1 = 940
-                    enclosure(knob(j).manual).y1 = 20
+                    enclosure(knob(i).manual).x1 = 940
+                    enclosure(knob(i).manual).y1 = 20
                 End If
-                If knob(j).manual = 4 And Main.CheckBoxSwell_IV.Checked = True Then
+                If knob(i).manual = 4 And Main.CheckBoxSwell_IV.Checked = True Then
                     manual(4).isEnclosed = True
-                    knob(j).isEnclosed = True
-                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).x1 = 940
-                    enclosure(knob(j).manual).y1 = 110
+                    knob(i).isEnclosed = True
+                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).x1 = 940
+                    enclosure(knob(i).manual).y1 = 110
                 End If
-                If knob(j).manual = 3 And Main.CheckBoxSwell_III.Checked = True Then
+                If knob(i).manual = 3 And Main.CheckBoxSwell_III.Checked = True Then
                     manual(3).isEnclosed = True
-                    knob(j).isEnclosed = True
-                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).x1 = 940
-                    enclosure(knob(j).manual).y1 = 200
+                    knob(i).isEnclosed = True
+                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).x1 = 940
+                    enclosure(knob(i).manual).y1 = 200
                 End If
-                If knob(j).manual = 2 And Main.CheckBoxSwell_II.Checked = True Then
+                If knob(i).manual = 2 And Main.CheckBoxSwell_II.Checked = True Then
                     manual(2).isEnclosed = True
-                    knob(j).isEnclosed = True
-                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).x1 = 940
-                    enclosure(knob(j).manual).y1 = 290
+                    knob(i).isEnclosed = True
+                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).x1 = 940
+                    enclosure(knob(i).manual).y1 = 290
                 End If
-                If knob(j).manual = 1 And Main.CheckBoxSwell_I.Checked = True Then
+                If knob(i).manual = 1 And Main.CheckBoxSwell_I.Checked = True Then
                     manual(1).isEnclosed = True
-                    knob(j).isEnclosed = True
-                    knob(j).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(j).manual))
-                    enclosure(knob(j).manual).x1 = 940
-                    enclosure(knob(j).manual).y1 = 380
+                    knob(i).isEnclosed = True
+                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    enclosure(knob(i).manual).x1 = 940
+                    enclosure(knob(i).manual).y1 = 380
                 End If
                 ' This runs for every rank knob, enclosed or not, so the name is also set for
                 ' manuals whose box is off. Only the isEnclosed tests below decide what is
                 ' written.
-                enclosure(knob(j).manual).name = "Enclosure Manual " & knob(j).manual.ToString
+                enclosure(knob(i).manual).name = "Enclosure Manual " & knob(i).manual.ToString
             End If
         Next i
         ' Enclosures are written from manual 5 down to 1, the same top-to-bottom order as their
@@ -394,35 +387,34 @@ Module ODFcode
     Public Sub prepare_ranks()
         ' records real ranks and links them to knobID or stops
         Dim n As Integer = 0
-        For i As Object = 1 To 96
-            Dim j As Integer = CInt(i)
-            If knob(j).isRank Then
+        For i As Integer = 1 To 96
+            If knob(i).isRank Then
                 n = n + 1
                 ' ------------------------------------------------------------------'
                 rank(i).ID = n
-                rank(i).name = n.ToString & " " & knob(j).name
+                rank(i).name = n.ToString & " " & knob(i).name
                 ' For example, subFolder "Manuals" and folder "Piccolo_1" give
                 ' "Manuals/Piccolo_1". make_rank matches exactly this combined form.
-                rank(i).folder = knob(j).subFolder & "/" & knob(j).folder
-                rank(i).manual = knob(j).manual
-                rank(i).numberOfPipes = knob(j).numberOfPipes
-                rank(i).hasTremulant = knob(j).isTremulated
-                rank(i).tremulantCode = knob(j).tremulantCode
-                rank(i).isEnclosed = knob(j).isEnclosed
-                rank(i).enclosureCode = knob(j).enclosureCode
+                rank(i).folder = knob(i).subFolder & "/" & knob(i).folder
+                rank(i).manual = knob(i).manual
+                rank(i).numberOfPipes = knob(i).numberOfPipes
+                rank(i).hasTremulant = knob(i).isTremulated
+                rank(i).tremulantCode = knob(i).tremulantCode
+                rank(i).isEnclosed = knob(i).isEnclosed
+                rank(i).enclosureCode = knob(i).enclosureCode
                 ' ------------------------------------------------------------------'
                 ' used in debug or testing phase
                 rank(i).knobNumber = "#ID " & i.ToString
-                rank(i).KnobName = knob(j).name
+                rank(i).KnobName = knob(i).name
                 ' "P" marks a pedal rank knob and "R" any other. make_rank puts the letter in
                 ' front of the knob number in its trace comment.
-                rank(i).knobReloadCode = IIf(knob(j).isPedalRank, "P", "R")
+                rank(i).knobReloadCode = IIf(knob(i).isPedalRank, "P", "R")
                 ' The division is indexed by the manual number, so a rank's level starts from its
                 ' own manual's volume.
-                rank(i).vol36 = division(knob(j).manual).volume
-                rank(i).vol96 = division(knob(j).manual).volume
+                rank(i).vol36 = division(knob(i).manual).volume
+                rank(i).vol96 = division(knob(i).manual).volume
                 ' make_rank reads rank(i), so it is called only after all fields are set.
-                make_rank(CInt(i))
+                make_rank(i)
                 Main.LabelCodfInfo.Text = "Writing Rank " & i.ToString
                 Main.LabelCodfInfo.Refresh()
             End If
@@ -433,13 +425,12 @@ Module ODFcode
     ''' </summary>
     Public Sub prepare_stopRanks()
         Dim n As Integer = 0
-        For i As Object = 0 To 96 ' start at zero : keep all knob ID
-            Dim j As Integer = CInt(i)
-            If knob(j).isRank Then
+        For i As Integer = 0 To 96 ' start at zero : keep all knob ID
+            If knob(i).isRank Then
                 n = n + 1
 
                 ' ------------------------------------------------------------------'
-                stopRank(i).name = n.ToString & " " & knob(j).name
+                stopRank(i).name = n.ToString & " " & knob(i).name
                 stopRank(i).stopCode = knob(i).stopcode
                 ' n has to equal the RankID that prepare_ranks gave this knob's rank. Both loops
                 ' count rank knobs in ascending knob order. The two counts agree only while knob 0
@@ -448,7 +439,7 @@ Module ODFcode
                 ' The mapping is fixed at 61 keys starting at note 36, so keys 36 to 96, whatever
                 ' numberOfKeys the division has.
                 stopRank(i).numberOfKeys = 61
-                make_stoprank(CInt(i))
+                make_stoprank(i)
                 Main.LabelCodfInfo.Text = "Writing SopRank " & i.ToString
                 Main.LabelCodfInfo.Refresh()
             End If
@@ -460,29 +451,28 @@ Module ODFcode
     ''' </summary>
     Public Sub prepare_stops()
         Dim n As Integer = 0
-        For i As Object = 1 To 96
-            Dim j As Integer = CInt(i)
-            If knob(j).isRank Then
+        For i As Integer = 1 To 96
+            If knob(i).isRank Then
                 n = n + 1
 
                 ' ------------------------------------------------------------------'
-                stopknob(i).name = n.ToString & " " & knob(j).name
-                stopknob(i).displayname = n.ToString & " " & knob(j).name ' can be not the same 
-                stopknob(i).stopCode = knob(j).stopcode
-                stopknob(i).text = knob(j).name
+                stopknob(i).name = n.ToString & " " & knob(i).name
+                stopknob(i).displayname = n.ToString & " " & knob(i).name ' can be not the same 
+                stopknob(i).stopCode = knob(i).stopcode
+                stopknob(i).text = knob(i).name
                 ' The leading "#" is dropped only from the on-screen text: "#Flute" shows as
                 ' "Flute", while name and displayname keep the "#". A rank knob's name must not be
                 ' empty, since Substring(0, 1) on "" throws ArgumentOutOfRangeException.
-                If knob(j).name.Substring(0, 1) = "#" Then stopknob(i).text = knob(j).name.Substring(1, Len(knob(j).name) - 1)
+                If knob(i).name.Substring(0, 1) = "#" Then stopknob(i).text = knob(i).name.Substring(1, Len(knob(i).name) - 1)
                 stopknob(i).styleID1 = buttonID
-                stopknob(i).x1 = knob(j).loc1.X
-                stopknob(i).y1 = knob(j).loc1.Y
+                stopknob(i).x1 = knob(i).loc1.X
+                stopknob(i).y1 = knob(i).loc1.Y
                 stopknob(i).styleID2 = jambButtonID
-                stopknob(i).jamb = CInt(knob(j).jamb)
-                stopknob(i).x2 = knob(j).loc2.X
-                stopknob(i).y2 = knob(j).loc2.Y
+                stopknob(i).jamb = CInt(knob(i).jamb)
+                stopknob(i).x2 = knob(i).loc2.X
+                stopknob(i).y2 = knob(i).loc2.Y
                 ' ------------------------------------------------------------------'
-                make_Stop(CInt(i))
+                make_Stop(i)
                 Main.LabelCodfInfo.Text = "Writing Stop " & i.ToString
                 Main.LabelCodfInfo.Refresh()
             End If
@@ -493,7 +483,7 @@ Module ODFcode
     ''' produce output.
     ''' </summary>
     Public Sub prepare_labels()
-        For i As Object = 0 To UBound(label)
+        For i As Integer = 0 To UBound(label)
             If label(i).isUsed Then make_labels(i)
         Next i
     End Sub
@@ -642,11 +632,10 @@ Module ODFcode
     ''' wrapper. The text is built in a local string and appended once, rather than rewriting the
     ''' box's text for every tag.
     ''' </summary>
-    Public Sub make_Division(div As Integer)
+    Public Sub make_Division(nbr As Integer)
         Main.LabelCodfInfo.Text = "Writing Divisions"
         Main.LabelCodfInfo.Refresh()
         Dim line As String = ""
-        Dim nbr As Integer = div
         line += "<division>" & vbCrLf
         line += "<DivisionCode>" & division(nbr).code & "</DivisionCode>" & vbCrLf
         line += "<Name>" & division(nbr).name & "</Name>" & vbCrLf
@@ -774,9 +763,8 @@ Module ODFcode
     ''' One coupler element is appended. The same name fills Name (prefixed "Coupler: "), both
     ''' display texts and DisplayName.
     ''' </summary>
-    Public Sub make_coupler(cp As Integer)
+    Public Sub make_coupler(nbr As Integer)
         Dim line As String = ""
-        Dim nbr = cp
 
         line += "<coupler>" & vbCrLf
         ' These XML comments carry the knob ID so that an element in the output can be traced back
@@ -833,9 +821,8 @@ Module ODFcode
     ''' The control uses style 3, written by make_customExpPedal. That style must be in the output
     ''' whenever an enclosure is.
     ''' </summary>
-    Public Sub make_enclosure(man As Integer)
+    Public Sub make_enclosure(nbr As Integer)
         Dim line As String = ""
-        Dim nbr = man
 
         line += "<enclosure>" & vbCrLf
         line += "<EnclosureCode>" & enclosure(nbr).enclosureCode & "</EnclosureCode>" & vbCrLf
@@ -1180,9 +1167,8 @@ Module ODFcode
     ''' <summary>
     ''' Every label uses style 13, at its own page and position, with its text inserted as is.
     ''' </summary>
-    Public Sub make_labels(lb As Integer)
+    Public Sub make_labels(nbr As Integer)
         Dim line As String = ""
-        Dim nbr = lb
 
         line += "<customdisplaylabel>" & vbCrLf
         line += "<Name>" & label(nbr).name & "</Name>" & vbCrLf
@@ -1213,7 +1199,6 @@ Module ODFcode
     ''' </summary>
     Public Sub make_bandeH()
         Dim line As String = ""
-        Dim x As Single = 0
         bandeH(0).posX = 1
         bandeH(0).posY = 447
         bandeH(0).jamb = 2
@@ -1229,13 +1214,10 @@ Module ODFcode
         bandeH(3).posX = 1
         bandeH(3).posY = 233
         bandeH(3).jamb = 3
-        ' x is a Single counted 0 to 3, and i is its integer copy used as the index. The names
-        ' come out as "bande 0" to "bande 3". Slot 4 of bandeH is never written.
-        x = 0
-        Do
-            Dim i As Integer = CInt(x)
+        ' The names come out as "bande 0" to "bande 3". Slot 4 of bandeH is never written.
+        For i As Integer = 0 To 3
             line += "<customdisplaylabel>" & vbCrLf
-            line += "<Name>bande " & x.ToString & "</Name>" & vbCrLf
+            line += "<Name>bande " & i.ToString & "</Name>" & vbCrLf
             line += "<CustomDisplay1_DisplayPageID></CustomDisplay1_DisplayPageID>" & vbCrLf
             line += "<CustomDisplay1_Text></CustomDisplay1_Text>" & vbCrLf
             line += "<CustomDisplay1_ControlStyleID></CustomDisplay1_ControlStyleID>" & vbCrLf
@@ -1253,8 +1235,7 @@ Module ODFcode
             line += "<CustomDisplay2_AlternateLayout1_PosPixels_X>0</CustomDisplay2_AlternateLayout1_PosPixels_X>" & vbCrLf
             line += "<CustomDisplay2_AlternateLayout1_PosPixels_Y>0</CustomDisplay2_AlternateLayout1_PosPixels_Y>" & vbCrLf
             line += "</customdisplaylabel>" & vbCrLf
-            x += 1
-        Loop Until x > 3
+        Next
         Main.RtbCODF.Text += line
     End Sub
     ''' <summary>
@@ -1307,21 +1288,19 @@ Module ODFcode
         Main.RtbCODF.Text += line
     End Sub
     ''' <summary>
-    ''' One rank element is appended from rank(rk), where rk is the knob ID. Tuning, level and
+    ''' One rank element is appended from rank(x), where x is the knob ID. Tuning, level and
     ''' harmonic shaping come from the folder special cases below.
     ''' </summary>
-    Public Sub make_rank(rk As Integer)
+    Public Sub make_rank(x As Integer)
         Dim c As Integer = 0
         Dim line As String
         ' CInt rounds a Single to the nearest integer, with ties going to the even value. A
         ' division volume of -2.5 gives 6 + -2.5 = 3.5, which becomes 4. A volume of -3.5 gives
         ' 2.5, which becomes 2.
-        Dim vol36 As Integer = CInt(6 + rank(rk).vol36)
+        Dim vol36 As Integer = CInt(6 + rank(x).vol36)
         Dim a As Integer = 0
         Dim b As Integer = 0
         line = ""
-        ' x is the rank's slot, which equals the knob ID.
-        Dim x As Integer = rk
         line += "<rank>" & vbCrLf
         ' This gives, for example, "R#ID 5" or "P#ID 12": the P/R code from prepare_ranks followed
         ' by the knob number.
@@ -1508,9 +1487,8 @@ Module ODFcode
     ''' One stoprank is appended, mapping division keys from 36 onward onto rank RankID whenever
     ''' stop StopCode is drawn.
     ''' </summary>
-    Public Sub make_stoprank(sr As Integer)
+    Public Sub make_stoprank(nbr As Integer)
         Dim line As String = ""
-        Dim nbr = sr
 
         line += "<stoprank>" & vbCrLf
         line += "<Name>" & stopRank(nbr).name & "</Name>" & vbCrLf
@@ -1539,9 +1517,8 @@ Module ODFcode
     ''' One stop element is appended. Both displays show the text without the "#", while Name and
     ''' DisplayName keep the number prefix.
     ''' </summary>
-    Public Sub make_Stop(stp As Integer)
+    Public Sub make_Stop(nbr As Integer)
         Dim line As String = ""
-        Dim nbr = stp
 
         line += "<stop>" & vbCrLf
         line += "<StopCode>" & stopknob(nbr).stopCode & "</StopCode>" & vbCrLf
@@ -1579,9 +1556,8 @@ Module ODFcode
     ''' One tremulant element is appended. The name comes from the manual number, and the display
     ''' text is always "TREMULANT".
     ''' </summary>
-    Public Sub make_tremulant(tr As Integer)
+    Public Sub make_tremulant(nbr As Integer)
         Dim line As String = ""
-        Dim nbr = tr
 
         line += "<tremulant>" & vbCrLf
         line += "<TremulantCode>" & tremulant(nbr).tremulantCode & "</TremulantCode>" & vbCrLf
