@@ -9,7 +9,7 @@ Partial Public Class Main
     ''' Text is matched to the Couplers list's entry whatever its case, so a name put in capitals
     ''' keeps its code; anything else returns 0.
     ''' </summary>
-    Function getCouplerCode(ByVal txt As String)
+    Function getCouplerCode(ByVal txt As String) As Integer
         Dim code As Integer
         For Each entry As String In CouplersList.Items
             If String.Compare(entry, txt, True) = 0 Then txt = entry
@@ -92,22 +92,16 @@ Partial Public Class Main
     ''' <summary>
     ''' Example: manual 0 gives 1700 and the pedal (5) gives 1750.
     ''' </summary>
-    Function GetTremulantCode(ByVal manual As Integer)
-        Dim code As Integer
-        code = 1700 + manual * 10
-
-        Return code
+    Function GetTremulantCode(ByVal manual As Integer) As Integer
+        Return 1700 + manual * 10
     End Function
 
-    Function getEnclosureCode(ByVal manual As Integer)
+    Function getEnclosureCode(ByVal manual As Integer) As Integer
         'Must return 210 for manual 1
         'Must return 220 for manual 2
         ' 3 digits
 
-        Dim code As Integer
-        code = 200 + manual * 10
-
-        Return code
+        Return 200 + manual * 10
     End Function
 
     ''' <summary>
@@ -116,7 +110,7 @@ Partial Public Class Main
     ''' on a one-manual organ. Indexes outside 1-96 return -1, as do 49-80 when nbrOfManuals is
     ''' below 1.
     ''' </summary>
-    Function getManualNumber(ByVal idx)
+    Function getManualNumber(ByVal idx As Integer) As Integer
         'Manual I    = 0
         'Manual II   = 1
         'Manual III  = 2
@@ -248,7 +242,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub clear_tremulated_stops()
-        Dim i
+        Dim i As Integer
         For i = 1 To 96
             knob(i).isTremulated = False
             knob(i).tremulantCode = 0
@@ -263,9 +257,9 @@ Partial Public Class Main
         Dim j As Integer
         Dim i As Integer
         Dim tremFound As Boolean
-        Dim m As Short
+        Dim m As Integer
         Dim n As Integer
-        Dim k As Short
+        Dim k As Integer
 
         ' Flags are cleared first so rows that no longer hold a tremulant do not stay marked.
         clear_tremulated_stops()
@@ -509,7 +503,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub ButtonLocationJamb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLocationJamb.Click
-        Dim j
+        Dim j As Integer
         compute_location_in_jambs()
         ' Lists one line per used knob: index, name, manual number as in the table below, then x
         ' and y in pixels.

@@ -77,10 +77,10 @@ Partial Public Class Main
 
         ' Swell V is enabled only at exactly five manuals; the lower boxes are enabled at their
         ' manual number or more.
-        CheckBoxSwell_V.Enabled = IIf(nbrOfManuals = 5, True, False)
-        CheckBoxSwell_IV.Enabled = IIf(nbrOfManuals >= 4, True, False)
-        CheckBoxSwell_III.Enabled = IIf(nbrOfManuals >= 3, True, False)
-        CheckBoxSwell_II.Enabled = IIf(nbrOfManuals >= 2, True, False)
+        CheckBoxSwell_V.Enabled = (nbrOfManuals = 5)
+        CheckBoxSwell_IV.Enabled = (nbrOfManuals >= 4)
+        CheckBoxSwell_III.Enabled = (nbrOfManuals >= 3)
+        CheckBoxSwell_II.Enabled = (nbrOfManuals >= 2)
 
     End Sub
 
@@ -579,7 +579,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub Create_handle(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonCreateHandles.Click
-        Dim i
+        Dim i As Integer
 
         RTBox.Text = ""
         ' This builds text for a Handles list of PictureBox1.Paint to PictureBox96.Paint. A line
@@ -604,9 +604,9 @@ Partial Public Class Main
 
     End Sub
 
-    Function getFileName(ByVal name As String)
+    Function getFileName(ByVal name As String) As String
         ' Only spaces, "/" and "-" are handled, and every other character passes unchanged. "Main
-        ' Organ - A/B" becomes "Main_Organ__AB". With no As clause, the return type is Object.
+        ' Organ - A/B" becomes "Main_Organ__AB".
         name = Replace(name, " ", "_")
         name = Replace(name, "/", "")
         name = Replace(name, "-", "")

@@ -250,9 +250,7 @@ Module ODFcode
             If knob(i).isCoupler Then
                 ' ------------------------------------------------------------------'
                 coupler(i).name = knob(i).name
-                ' CInt throws InvalidCastException if the looked-up code cannot be converted to an
-                ' Integer.
-                coupler(i).couplerCode = CInt(Main.getCouplerCode(knob(i).name))
+                coupler(i).couplerCode = Main.getCouplerCode(knob(i).name)
                 coupler(i).styleID1 = buttonID
                 coupler(i).x1 = knob(i).loc1.X
                 coupler(i).y1 = knob(i).loc1.Y
@@ -288,7 +286,7 @@ Module ODFcode
                 ' The code is looked up from the manual alone, not from the knob. Every tremulant
                 ' knob on one manual therefore gets that manual's code, and make_tremulant names
                 ' each one "Tremulant: " plus the manual number.
-                tremulant(i).tremulantCode = CInt(Main.GetTremulantCode(knob(i).manual))
+                tremulant(i).tremulantCode = Main.GetTremulantCode(knob(i).manual)
                 tremulant(i).styleID1 = buttonID
                 tremulant(i).x1 = knob(i).loc1.X
                 tremulant(i).y1 = knob(i).loc1.Y
@@ -328,7 +326,7 @@ Module ODFcode
                 If knob(i).manual = 5 And Main.CheckBoxSwell_V.Checked = True Then
                     knob(i).isEnclosed = True
                     manual(5).isEnclosed = True
-                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    knob(i).enclosureCode = Main.getEnclosureCode(knob(i).manual)
                     enclosure(knob(i).manual).enclosureCode = knob(i).enclosureCode
                     ' All swell controls sit at x 940, stacked 90 px apart with manual 5 at the
                     ' top: 5 at 20, 4 at 110, 3 at 200, 2 at 290 and 1 at 380.
@@ -338,32 +336,32 @@ Module ODFcode
                 If knob(i).manual = 4 And Main.CheckBoxSwell_IV.Checked = True Then
                     manual(4).isEnclosed = True
                     knob(i).isEnclosed = True
-                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
-                    enclosure(knob(i).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    knob(i).enclosureCode = Main.getEnclosureCode(knob(i).manual)
+                    enclosure(knob(i).manual).enclosureCode = Main.getEnclosureCode(knob(i).manual)
                     enclosure(knob(i).manual).x1 = 940
                     enclosure(knob(i).manual).y1 = 110
                 End If
                 If knob(i).manual = 3 And Main.CheckBoxSwell_III.Checked = True Then
                     manual(3).isEnclosed = True
                     knob(i).isEnclosed = True
-                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
-                    enclosure(knob(i).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    knob(i).enclosureCode = Main.getEnclosureCode(knob(i).manual)
+                    enclosure(knob(i).manual).enclosureCode = Main.getEnclosureCode(knob(i).manual)
                     enclosure(knob(i).manual).x1 = 940
                     enclosure(knob(i).manual).y1 = 200
                 End If
                 If knob(i).manual = 2 And Main.CheckBoxSwell_II.Checked = True Then
                     manual(2).isEnclosed = True
                     knob(i).isEnclosed = True
-                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
-                    enclosure(knob(i).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    knob(i).enclosureCode = Main.getEnclosureCode(knob(i).manual)
+                    enclosure(knob(i).manual).enclosureCode = Main.getEnclosureCode(knob(i).manual)
                     enclosure(knob(i).manual).x1 = 940
                     enclosure(knob(i).manual).y1 = 290
                 End If
                 If knob(i).manual = 1 And Main.CheckBoxSwell_I.Checked = True Then
                     manual(1).isEnclosed = True
                     knob(i).isEnclosed = True
-                    knob(i).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
-                    enclosure(knob(i).manual).enclosureCode = CInt(Main.getEnclosureCode(knob(i).manual))
+                    knob(i).enclosureCode = Main.getEnclosureCode(knob(i).manual)
+                    enclosure(knob(i).manual).enclosureCode = Main.getEnclosureCode(knob(i).manual)
                     enclosure(knob(i).manual).x1 = 940
                     enclosure(knob(i).manual).y1 = 380
                 End If

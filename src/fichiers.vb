@@ -39,7 +39,7 @@ Module fichiers
     Public Sub reload_CODF()
         Dim input_filename, linedata, knobName, CurrentKnobID, typeOfObject As String
         Dim CODF_file As System.IO.StreamReader
-        Dim f As Single
+        Dim f As Integer
         Dim assignedControl As PictureBox
 
         '--- reading the CODF file ---
@@ -155,7 +155,7 @@ Module fichiers
         End Try
     End Sub
 
-    Public Function getPictureBox(ByVal knobID As String)
+    Public Function getPictureBox(ByVal knobID As String) As PictureBox
         Dim KnobNo As Single
         KnobNo = Val(knobID)
 
