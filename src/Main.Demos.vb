@@ -291,12 +291,10 @@ Partial Public Class Main
     ''' converts to 0 and writes knob(0).
     ''' </summary>
     Public Sub assignStop(ByVal pbox As System.Windows.Forms.PictureBox, ByVal stopName As String)
-        Dim knobNumber As Short
         Dim knobIndex As Integer
-        knobNumber = CType(pbox.Tag, Short)
+        knobIndex = pbox.Tag
 
         set_image_On(pbox)
-        knobIndex = knobNumber
         knob(knobIndex).used = True
         knob(knobIndex).name = stopName
         knob(knobIndex).isRank = True
@@ -310,26 +308,26 @@ Partial Public Class Main
         knob(knobIndex).folder = getFileName(knob(knobIndex).name)
         ' The manual number is needed before enclosureCode and stopcode, which are both derived
         ' from it.
-        knob(knobIndex).manual = getManualNumber(knobNumber)
+        knob(knobIndex).manual = getManualNumber(knobIndex)
         knob(knobIndex).enclosureCode = getEnclosureCode(knob(knobIndex).manual)
         LabelManual.Text = knob(knobIndex).manual.ToString
         ' Example: manual 2 and knob 50 give 2000 + 200 + 50 = 2250. A pedal knob 3 on manual 0
         ' would give 2003.
-        knob(knobIndex).stopcode = 2000 + 100 * (knob(knobIndex).manual) + knobNumber
+        knob(knobIndex).stopcode = 2000 + 100 * (knob(knobIndex).manual) + knobIndex
         knob(knobIndex).loc1 = pbox.Location
 
         ' Knob numbers 1 to 16 are the pedal knobs; every higher number is treated as a manual
         ' knob.
-        Select Case (knobNumber)
+        Select Case (knobIndex)
             Case Is <= 16
                 knob(knobIndex).subFolder = "Pedals"
-                knob(knobIndex).numberOfPipes = CType(pedalsNbrOfPipes, Integer)
+                knob(knobIndex).numberOfPipes = pedalsNbrOfPipes
                 ' isPedalRank is set only in this branch; the manual branch leaves whatever value
                 ' the knob already held.
                 knob(knobIndex).isPedalRank = True
             Case Else
                 knob(knobIndex).subFolder = "Manuals"
-                knob(knobIndex).numberOfPipes = CType(manualsNbrOfPipes, Integer)
+                knob(knobIndex).numberOfPipes = manualsNbrOfPipes
         End Select
 
         ' Counters rise on every call without checking whether the knob was already used. Callers
@@ -347,43 +345,38 @@ Partial Public Class Main
     ''' the knob number, and any other code, including an empty one, means manual.
     ''' </summary>
     Public Sub assignReloadStop(ByVal pbox As System.Windows.Forms.PictureBox, ByVal stopName As String, ByVal knobCode As String)
-        Dim btest As Boolean = True
-        Dim knobNumber As Short
         Dim knobIndex As Integer
-        knobNumber = CType(pbox.Tag, Short)
+        knobIndex = pbox.Tag
 
         set_image_On(pbox)
-        knobIndex = knobNumber
         knob(knobIndex).used = True
         knob(knobIndex).name = stopName
         knob(knobIndex).isRank = True
-        knob(knobIndex).isPedalRank = IIf(knobCode = "P", True, False)
+        knob(knobIndex).isPedalRank = (knobCode = "P")
         knob(knobIndex).isCoupler = False
         knob(knobIndex).isTremulant = False
         If CheckBoxNameInCaps.Checked Then
             knob(knobIndex).name = knob(knobIndex).name.ToUpper
         End If
         knob(knobIndex).folder = getFileName(knob(knobIndex).name)
-        knob(knobIndex).manual = getManualNumber(knobNumber)
+        knob(knobIndex).manual = getManualNumber(knobIndex)
         ' The pipe count is chosen by manual number 0 rather than by the knob number range, so it
         ' can disagree with subFolder if the file's knobCode and the knob's manual do not match.
         Select Case (knob(knobIndex).manual)
             Case 0
-                knob(knobIndex).numberOfPipes = CType(pedalsNbrOfPipes, Integer)
+                knob(knobIndex).numberOfPipes = pedalsNbrOfPipes
             Case Else
-                knob(knobIndex).numberOfPipes = CType(manualsNbrOfPipes, Integer)
+                knob(knobIndex).numberOfPipes = manualsNbrOfPipes
         End Select
         knob(knobIndex).enclosureCode = getEnclosureCode(knob(knobIndex).manual)
         LabelManual.Text = knob(knobIndex).manual.ToString
-        knob(knobIndex).stopcode = 2000 + 100 * (knob(knobIndex).manual) + knobNumber
+        knob(knobIndex).stopcode = 2000 + 100 * (knob(knobIndex).manual) + knobIndex
         knob(knobIndex).loc1 = pbox.Location
 
-        ' btest is always True, so the second case matches every pedal rank. Together the two
-        ' cases cover both Boolean values.
         Select Case (knob(knobIndex).isPedalRank)
             Case Is = False
                 knob(knobIndex).subFolder = "Manuals"
-            Case Is = btest
+            Case Is = True
                 knob(knobIndex).subFolder = "Pedals"
         End Select
         nbKnobsUsed = nbKnobsUsed + 1
@@ -399,12 +392,10 @@ Partial Public Class Main
     ''' back.
     ''' </summary>
     Public Sub assignCoupler(ByVal pbox As System.Windows.Forms.PictureBox, ByVal couplerName As String)
-        Dim knobNumber As Short
         Dim knobIndex As Integer
-        knobNumber = CType(pbox.Tag, Short)
+        knobIndex = pbox.Tag
 
         set_image_On(pbox)
-        knobIndex = knobNumber
         knob(knobIndex).used = True
         knob(knobIndex).name = couplerName
         knob(knobIndex).isRank = False
@@ -414,7 +405,7 @@ Partial Public Class Main
             knob(knobIndex).name = knob(knobIndex).name.ToUpper
         End If
         knob(knobIndex).couplerCode = getCouplerCode(knob(knobIndex).name)
-        knob(knobIndex).manual = getManualNumber(knobNumber)
+        knob(knobIndex).manual = getManualNumber(knobIndex)
         ' A coupler shows no manual number in the label, unlike a stop.
         LabelManual.Text = ""
         knob(knobIndex).loc1 = pbox.Location

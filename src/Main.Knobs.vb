@@ -11,8 +11,8 @@ Partial Public Class Main
     Dim selectedKnobIndex As Integer
     Dim nbKnobsUsed As Integer
     Dim nbStopsUsed As Integer
-    Dim manualsNbrOfPipes
-    Dim pedalsNbrOfPipes
+    Dim manualsNbrOfPipes As Integer
+    Dim pedalsNbrOfPipes As Integer
     Dim neverWarned As Boolean
 
     Public Sub init_all()
@@ -103,7 +103,6 @@ Partial Public Class Main
     Private Sub init_PictureBoxes()
 
         Dim k As Control
-        Dim j As Integer = 0
 
         Dim sz As Size
         sz.Height = 30 : sz.Width = 90
@@ -128,7 +127,6 @@ Partial Public Class Main
                 box.BackColor = Color.Empty
                 set_image_Off(box)
             End If
-            j = j + 1
         Next
     End Sub
 
@@ -584,8 +582,7 @@ Partial Public Class Main
         ' An unused knob shows only its background image. Names are drawn 5,8 pixels in from the
         ' corner of the 90x30 box, with no clipping for long names.
         If knob(index).used Then
-            Dim stri As String = knob(index).name
-            e.Graphics.DrawString(stri, knobFont, Brushes.Black, New PointF(5, 8))
+            e.Graphics.DrawString(knob(index).name, knobFont, Brushes.Black, New PointF(5, 8))
         End If
     End Sub
 
