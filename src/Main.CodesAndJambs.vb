@@ -302,10 +302,9 @@ Partial Public Class Main
     ''' </summary>
     Sub compute_drawstops_location()
         Dim Pos As Integer
-        Dim X As Single
-        Dim Y As Single
+        Dim Y As Integer
 
-        Dim sweep As Single = 105
+        Dim sweep As Integer = 105
         set_jamb_buttons()
         needJamb2 = True
 
@@ -316,71 +315,65 @@ Partial Public Class Main
 
         sweep = 105
         Y = 560
-        For X = 1 To 8
-            Pos = CInt(X)
+        For Pos = 1 To 8
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 2
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 453
-        For X = 9 To 16
-            Pos = CInt(X)
+        For Pos = 9 To 16
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 2
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 346
-        For X = 17 To 24
-            Pos = CInt(X)
+        For Pos = 17 To 24
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 2
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 239
-        For X = 25 To 32
-            Pos = CInt(X)
+        For Pos = 25 To 32
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 2
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 132
-        For X = 33 To 40
-            Pos = CInt(X)
+        For Pos = 33 To 40
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 2
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 25
-        For X = 41 To 48
-            Pos = CInt(X)
+        For Pos = 41 To 48
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 2
             End If
             sweep += 112
@@ -389,73 +382,67 @@ Partial Public Class Main
         '==================================================
         ' Second jamb
         '==================================================
-        sweep = 105.0
+        sweep = 105
         Y = 560
-        For X = 49 To 56
-            Pos = CInt(X)
+        For Pos = 49 To 56
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 3
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 453
-        For X = 57 To 64
-            Pos = CInt(X)
+        For Pos = 57 To 64
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 3
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 346
-        For X = 65 To 72
-            Pos = CInt(X)
+        For Pos = 65 To 72
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 3
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 239
-        For X = 73 To 80
-            Pos = CInt(X)
+        For Pos = 73 To 80
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 3
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 132
-        For X = 81 To 88
-            Pos = CInt(X)
+        For Pos = 81 To 88
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 3
             End If
             sweep += 112
         Next
 
-        sweep = 105.0
+        sweep = 105
         Y = 25
-        For X = 89 To 96
-            Pos = CInt(X)
+        For Pos = 89 To 96
             If knob(Pos).used = True Then
-                knob(Pos).loc2.X = CInt(sweep)
-                knob(Pos).loc2.Y = CInt(Y)
+                knob(Pos).loc2.X = sweep
+                knob(Pos).loc2.Y = Y
                 knob(Pos).jamb = 3
             End If
             sweep += 112
