@@ -6,7 +6,6 @@ Imports System.Drawing
 Imports System.Threading
 
 Partial Public Class Main
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Per-keyboard record holding only an in-use flag and a name.

@@ -1,5 +1,4 @@
 Partial Class Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents TabControl As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage

@@ -1,7 +1,6 @@
 Option Explicit On 
 
 Partial Public Class Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents labelInf As System.Windows.Forms.Label
     Friend WithEvents CheckBoxNameInCaps As System.Windows.Forms.CheckBox

@@ -1,5 +1,4 @@
 Partial Class Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents ButtonCreateCODF As System.Windows.Forms.Button
     Friend WithEvents RtbCODF As System.Windows.Forms.RichTextBox

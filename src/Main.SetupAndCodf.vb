@@ -1,7 +1,6 @@
 Imports System.IO
 
 Partial Public Class Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents NumericNbrOfManuals As System.Windows.Forms.NumericUpDown
 

@@ -1,5 +1,4 @@
 Partial Public Class Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents TextBoxShortName As System.Windows.Forms.TextBox
     Friend WithEvents Label19 As System.Windows.Forms.Label
