@@ -218,7 +218,7 @@ Partial Public Class Main
     ''' </summary>
     Sub clear_pBoxes()
         Dim j As Integer
-        Dim ctrl As Object
+        Dim ctrl As Control
         nbKnobsUsed = 0
         LabelKnobsUsed.Text = nbKnobsUsed
         nbStopsUsed = 0
