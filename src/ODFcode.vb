@@ -219,13 +219,12 @@ Module ODFcode
     ''' </summary>
     Public tremulantFrequency As Single = 5.2
     ''' <summary>
-    ''' OrganDefinitionFilename repeats this ID as a literal, so changing one does not change the
-    ''' other.
+    ''' OrganDefinitionFilename is built from this ID once, when the module starts.
     ''' </summary>
     Public UniqueOrganID As String = "891512"
     Public organName As String = "Basilica Organ"
     Public ShortName As String = "Basilica"
-    Public OrganDefinitionFilename As String = "Basilica (891512)"
+    Public OrganDefinitionFilename As String = "Basilica (" & UniqueOrganID & ")"
     ''' <summary>
     ''' Both reverb values are copied into every rank element.
     ''' </summary>
