@@ -1,4 +1,4 @@
-''' <summary>Job 16: the INFOS tab, kept for the author only.</summary>
+''' <summary>The INFOS tab, kept for the author only.</summary>
 Public Class AuthorToolsTests
     Inherits FormTest
 

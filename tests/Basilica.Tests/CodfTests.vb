@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-''' <summary>Jobs 9 to 12: the CODF folder, creating, saving and reloading the CODF.</summary>
+''' <summary>The CODF folder, creating, saving and reloading the CODF.</summary>
 Public Class CodfTests
     Inherits FormTest
 

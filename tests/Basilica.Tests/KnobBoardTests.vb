@@ -1,4 +1,4 @@
-''' <summary>Jobs 2 to 7: the knob board on the STOPS &amp; COUPLERS tab.</summary>
+''' <summary>The knob board on the STOPS &amp; COUPLERS tab.</summary>
 Public Class KnobBoardTests
     Inherits FormTest
 

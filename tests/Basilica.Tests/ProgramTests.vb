@@ -1,4 +1,4 @@
-''' <summary>Jobs 13 to 15: register, help and Init All.</summary>
+''' <summary>Register, help and Init All.</summary>
 Public Class ProgramTests
     Inherits FormTest
 

@@ -1,4 +1,4 @@
-''' <summary>Job 8: the SETUP tab.</summary>
+''' <summary>The SETUP tab.</summary>
 Public Class SetupTests
     Inherits FormTest
 

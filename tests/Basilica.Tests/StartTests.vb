@@ -1,4 +1,4 @@
-''' <summary>Job 1: the start.</summary>
+''' <summary>The program's start.</summary>
 Public Class StartTests
     Inherits FormTest
 
