@@ -1558,7 +1558,7 @@ Module ODFcode
 
         line += "<tremulant>" & vbCrLf
         line += "<TremulantCode>" & tremulant(nbr).tremulantCode & "</TremulantCode>" & vbCrLf
-        line += "<Name>Tremulant: " & CStr(tremulant(nbr).manual) & "</Name>" & vbCrLf
+        line += "<Name>Tremulant: " & tremulant(nbr).manual & "</Name>" & vbCrLf
         line += "<CustomDisplay1_DisplayPageID>1</CustomDisplay1_DisplayPageID>" & vbCrLf
         line += "<CustomDisplay1_Text>TREMULANT</CustomDisplay1_Text>" & vbCrLf
         line += "<CustomDisplay1_ControlStyleID>" & tremulant(nbr).styleID1 & "</CustomDisplay1_ControlStyleID>" & vbCrLf

@@ -156,7 +156,7 @@ Module fichiers
     End Sub
 
     Public Function getPictureBox(ByVal knobID As String) As PictureBox
-        Dim KnobNo As Single
+        Dim KnobNo As Integer
         KnobNo = Val(knobID)
 
         For Each c As Control In Main.TabPage1.Controls
